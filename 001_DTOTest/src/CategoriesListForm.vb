@@ -51,7 +51,7 @@ Partial Friend Class CategoriesListForm
 	End Sub
 	
 	Public Sub InitSession(ByRef Session As DtoSession)
-        Dim ListColumns As New Windows.Forms.ListView.ColumnHeaderCollection(CategoriesListView)
+        Dim ListColumns As Windows.Forms.ListView.ColumnHeaderCollection = CategoriesListView.Columns
 		Dim ListItem As Windows.Forms.ListViewItem
         Dim c As DtoCategory
 		

@@ -172,8 +172,8 @@ Friend Partial Class DBNamesForm
     Private Sub DBNamesForm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim cha As ListView.ColumnHeaderCollection
 
-        ' The collection wraps the list view's own columns, so Add puts the header on the control.
-        cha = New ListView.ColumnHeaderCollection(Me.DataLocationsListView)
+        ' The collection is the list view's own columns, so Add puts the header on the control.
+        cha = Me.DataLocationsListView.Columns
         Call cha.Add("Data Locations:", 2700)
 
     End Sub

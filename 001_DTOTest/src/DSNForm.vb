@@ -34,7 +34,7 @@ Friend Class DSNForm
         Dim lstHeaders As Windows.Forms.ListView.ColumnHeaderCollection
         Dim lstItm As System.Windows.Forms.ListViewItem
 
-        lstHeaders = New Windows.Forms.ListView.ColumnHeaderCollection(DSNListView)
+        lstHeaders = DSNListView.Columns
         DSNListView.FullRowSelect = True
         lstHeaders.Add("dsnName", 1500)
         lstHeaders.Add("dsnDesc", 2250)

@@ -89,6 +89,47 @@ Friend Class DTOTestForm
 
     End Sub
 
+    ''' <summary>
+    ''' Points db at the fixed database DEMODATA through the current session, which is replaced
+    ''' after each disconnect.
+    ''' </summary>
+    Private Function DemoDatabase(ByVal db As DtoDatabase) As DtoDatabase
+        db.Name = "DEMODATA"
+        db.Session = m_dtosession
+        DemoDatabase = db
+    End Function
+
+    Private Sub ShowResult(ByVal r As DTOLib2.dtoResult, ByVal Done As String, ByVal Failed As String)
+        If r = DTOLib2.dtoResult.Dto_Success Then
+            MsgBox(Done, MsgBoxStyle.Exclamation, "Information")
+        Else
+            MsgBox(Failed & ": " & m_dtosession.Error(r), MsgBoxStyle.Exclamation, "Error")
+        End If
+    End Sub
+
+    Private Sub pvSecureDatabase_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        ShowResult(DemoDatabase(New DtoDatabase).Secure(), "Database Secured", "Secure Database Failed")
+    End Sub
+
+    Private Sub pvUnSecureDatabase_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        ShowResult(DemoDatabase(New DtoDatabase).UnSecure(), "Database Unsecured", "Unsecure Database Failed")
+    End Sub
+
+    Private Sub OpenDatabase_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        ShowResult(DemoDatabase(m_dbOpenClose).Open(), "Database Opened", "Open Database Failed")
+    End Sub
+
+    Private Sub CloseDatabase_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        ShowResult(DemoDatabase(m_dbOpenClose).Close(), "Database Closed", "Close Database Failed")
+    End Sub
+
+    ''' <summary>
+    ''' The copy always takes the same name, so a second copy fails because the name exists.
+    ''' </summary>
+    Private Sub CopyDatabase_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        ShowResult(DemoDatabase(New DtoDatabase).Copy("DEMOCOPY"), "Database Copied to DEMOCOPY", "Copy Database Failed")
+    End Sub
+
     Private Sub ConnectionServer_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ConnectionServer.TextChanged
         ' Whitespace alone still enables Connect, because ConnectCommand_Click checks only for an
         ' empty string.

@@ -69,10 +69,9 @@ Friend Class GeneralInfoForm
 		'This procedure initializes the ListViews with the DtoOpenFiles and
 		'DtoFileHandles objects.
 
-		Dim lvcheadFile As ListView.ColumnHeaderCollection = New ListView.ColumnHeaderCollection(Me.TopListView)
-		' A ColumnHeaderCollection built on a ListView adds to that control's own Columns, so
-		' these headers appear directly in the lists.
-		Dim lvcheadFileHandle As ListView.ColumnHeaderCollection = New ListView.ColumnHeaderCollection(Me.BottomListView)
+		Dim lvcheadFile As ListView.ColumnHeaderCollection = Me.TopListView.Columns
+		' These are the controls' own Columns, so the headers appear directly in the lists.
+		Dim lvcheadFileHandle As ListView.ColumnHeaderCollection = Me.BottomListView.Columns
 		Dim [of] As DtoOpenFile
 		Dim lvItem As ListViewItem
 		Dim lvItems As ListView.ListViewItemCollection
@@ -134,14 +133,14 @@ Friend Class GeneralInfoForm
 		'This procedure initializes the ListView with the DtoCommStat and
 		'DtoProtocolStats objects.
 
-		Dim lvcheadProtocol As ListView.ColumnHeaderCollection = New ListView.ColumnHeaderCollection(Me.TopListView)
+		Dim lvcheadProtocol As ListView.ColumnHeaderCollection = Me.TopListView.Columns
 		Dim lvitemProtcl As ListViewItem
 		Dim lvItems As ListView.ListViewItemCollection
 		Dim ps As DtoProtocolStat
 
-		' This collection wraps TopListView's own Items, so rows added through it appear in the
+		' This collection is TopListView's own Items, so rows added through it appear in the
 		' list.
-		lvItems = New ListView.ListViewItemCollection(Me.TopListView)
+		lvItems = Me.TopListView.Items
 
 		lvcheadProtocol.Add("Property", 2700)
 		lvcheadProtocol.Add("Value", 2700)
@@ -214,7 +213,7 @@ Friend Class GeneralInfoForm
 		'This procedure initializes the ListViews with the DtoMkdeClients and
 		'DtoMkdeClientHandles objects
 
-		Dim lvcheadClient As ListView.ColumnHeaderCollection = New ListView.ColumnHeaderCollection(Me.TopListView)
+		Dim lvcheadClient As ListView.ColumnHeaderCollection = Me.TopListView.Columns
 
 
 		'Create coloumns in the list view
@@ -275,11 +274,11 @@ Friend Class GeneralInfoForm
 		Dim lvItems As ListView.ListViewItemCollection
 
 		'Create coloumns in the list view
-		Dim lvcheadUsage As ListView.ColumnHeaderCollection = New ListView.ColumnHeaderCollection(Me.TopListView)
+		Dim lvcheadUsage As ListView.ColumnHeaderCollection = Me.TopListView.Columns
 
 		Dim lDtoMonitor As DtoMonitor
 
-		lvItems = New ListView.ListViewItemCollection(Me.TopListView)
+		lvItems = Me.TopListView.Items
 
 		lvcheadUsage.Add("Property", 2700)
 		lvcheadUsage.Add("Value", 2700)
@@ -377,7 +376,7 @@ Friend Class GeneralInfoForm
     ''' Only the open-files and client views have child rows to show, so clicks in the other views
     ''' change nothing.
     ''' </summary>
-    Private Sub TopListView_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TopListView_ClickEvent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TopListView.Click
 
         'This subprocedure initializes the BottomListView with child objects of
         'objects listed in the TopListView. E.g. List FileHandle objects under a 
@@ -416,10 +415,10 @@ Friend Class GeneralInfoForm
         lvItems.Clear()
 
         If Not (lvitemHandle Is Nothing) Then
-            ' The row index is used directly as the key into OpenFiles, so the TopListView rows
-            ' must stay in the same order and count as the OpenFiles collection. Sorting the list
-            ' or skipping a file would show another file's handles.
-            lCurrentOpenFile = m_dtosession.Monitor.OpenFiles.Item(lvitemHandle.Index)
+            ' OpenFiles is read from 1, so row index 0 maps to Item(1). The TopListView rows must
+            ' stay in the same order and count as the OpenFiles collection. Sorting the list or
+            ' skipping a file would show another file's handles.
+            lCurrentOpenFile = m_dtosession.Monitor.OpenFiles.Item(lvitemHandle.Index + 1)
 
             If Not (lCurrentOpenFile Is Nothing) Then
                 lFileHandles = lCurrentOpenFile.FileHandles

@@ -50,10 +50,10 @@ Partial Friend Class SQLConnectionForm
 	End Property
 	
 	Private Sub SQLConnectionForm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        ' This collection wraps the list view's own columns, so adding here adds to
+        ' This collection is the list view's own columns, so adding here adds to
         ' SQLConnectionListView. Load and DisplayProperties both rebuild the same ten columns, and
         ' whichever runs last sets the widths (Host Name 900 or 450).
-        Dim columns As New System.Windows.Forms.ListView.ColumnHeaderCollection(SQLConnectionListView)
+        Dim columns As System.Windows.Forms.ListView.ColumnHeaderCollection = SQLConnectionListView.Columns
 
         SQLConnectionListView.FullRowSelect = True
         SQLConnectionListView.Columns.Clear()
@@ -86,7 +86,7 @@ Partial Friend Class SQLConnectionForm
 		Dim sqlClient As DTOLib2.DtoSQLClient
 		SQLConnectionListView.Items.Clear()
 
-        Dim columns As New System.Windows.Forms.ListView.ColumnHeaderCollection(SQLConnectionListView)
+        Dim columns As System.Windows.Forms.ListView.ColumnHeaderCollection = SQLConnectionListView.Columns
 
         SQLConnectionListView.FullRowSelect = True
         SQLConnectionListView.Columns.Clear()

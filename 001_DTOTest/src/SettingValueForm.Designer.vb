@@ -110,6 +110,7 @@ Me.CheckListView.Size = New System.Drawing.Size(305, 121)
 Me.CheckListView.Location = New System.Drawing.Point(16, 232)
 Me.CheckListView.TabIndex = 10
 Me.CheckListView.Name = "CheckListView"
+Me.CheckListView.CheckBoxes = True
 Me.BooleanCheck.Size = New System.Drawing.Size(305, 25)
 Me.BooleanCheck.Location = New System.Drawing.Point(16, 232)
 Me.BooleanCheck.TabIndex = 9

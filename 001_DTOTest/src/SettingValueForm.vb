@@ -78,7 +78,7 @@ Friend Class SettingValueForm
 		HelpStringText.Text = m_setting.Help
 		
 		' Adding to this collection adds a column to CheckListView.
-		selhdrs = New ListView.ColumnHeaderCollection(CheckListView)
+		selhdrs = CheckListView.Columns
 		Select Case m_setting.Type
 			Case DTOLib2.dtoSettingType.dtoSettingTypeBoolean
 				BooleanCheck.Text = Me.Text

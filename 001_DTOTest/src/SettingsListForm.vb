@@ -54,7 +54,7 @@ Friend Class SettingsListForm
 
 		' Headers added here go to SettingsListView, and their order must match the sub-items
 		' added in PopulateSettingList.
-		myColumns = New System.Windows.Forms.ListView.ColumnHeaderCollection(Me.SettingsListView)
+		myColumns = Me.SettingsListView.Columns
 		Me.SettingsListView.FullRowSelect = True
 		mySettingListView = Me.SettingsListView.Items
 		mybool = False

@@ -99,6 +99,7 @@ Module SharedModule
 			
 			If lpIDList Then
 				Call SHGetPathFromIDList(lpIDList, szPath)
+				szPath = Split(szPath, vbNullChar)(0)
 			Else
 				BrowseForFolderComputer = ""
 				Exit Function
