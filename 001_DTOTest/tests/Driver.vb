@@ -51,7 +51,7 @@ Friend Module Driver
             Throw New TimeoutException("The forms did not finish; messages: " & String.Join(" | ", Said))
         End If
         UiControl.EndInvoke(result)
-        Assert.Empty(Faults)
+        Assert.True(Faults.Count = 0, String.Join(Environment.NewLine, Faults))
         Assert.Empty(Answers)
     End Sub
 
@@ -132,7 +132,15 @@ Friend Module Driver
                 Said.Add(f.Text & ": " & text)
                 f.BeginInvoke(Sub() f.DialogResult = DialogResult.OK)
             ElseIf Answers.Count > 0 Then
-                f.BeginInvoke(Answers.Dequeue(), f)
+                Dim act = Answers.Dequeue()
+                f.BeginInvoke(Sub()
+                                  Try
+                                      act(f)
+                                  Catch ex As Exception
+                                      Faults.Add(f.GetType().Name & ": " & ex.Message)
+                                      f.Hide()
+                                  End Try
+                              End Sub)
             Else
                 Faults.Add("Unanswered dialog " & f.GetType().Name)
                 f.BeginInvoke(Sub() f.Hide())

@@ -8,7 +8,11 @@ Public MustInherit Class ConnectedTest
         Connect(Main, "localhost")
     End Sub
 
+    Protected Overridable Sub Finish()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        Finish()
         Quit(Main)
     End Sub
 End Class

@@ -32,7 +32,7 @@ Public Class DtoMonitor
     ' Usage: each session is one client, served by one thread; nothing here takes a lock or
     ' begins a transaction.
     Public ReadOnly CurLicensesInUse As Integer = Sessions.Count
-    Public ReadOnly PeakLicensesInUse As Integer = PeakClients
+    Public ReadOnly PeakLicensesInUse As Integer = Engine.PeakClients
     Public ReadOnly MaxLicenses As Integer = Engine.MaxClients
     Public ReadOnly CurFilesInUse As Integer = Engine.OpenFiles().Count
     Public ReadOnly PeakFilesInUse As Integer = PeakFiles
