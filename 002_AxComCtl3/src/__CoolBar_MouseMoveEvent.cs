@@ -1,0 +1,21 @@
+namespace AxComCtl3;
+
+/// <summary>
+/// The values of a mouse movement over the toolbar band: the buttons held, the shift keys and the
+/// pointer position.
+/// </summary>
+public class __CoolBar_MouseMoveEvent
+{
+    public short button;
+    public short shift;
+    public float x;
+    public float y;
+
+    public __CoolBar_MouseMoveEvent(short button, short shift, float x, float y)
+    {
+        this.button = button;
+        this.shift = shift;
+        this.x = x;
+        this.y = y;
+    }
+}
