@@ -21,7 +21,6 @@ Friend Module Driver
         Dim t As New Thread(Sub()
                                 UiControl = New Control()
                                 UiControl.CreateControl()
-                                Dim h = UiControl.Handle
                                 Dim timer As New System.Windows.Forms.Timer With {.Interval = 20}
                                 AddHandler timer.Tick, AddressOf AnswerDialogs
                                 timer.Start()
