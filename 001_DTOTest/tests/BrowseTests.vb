@@ -1,22 +1,18 @@
 ''' <summary>The browse dialogs, through the native stand-in of the Windows shell.</summary>
 Public Class BrowseTests
+    Inherits ProgramTest
 
     <Fact>
     Public Sub ComputerBrowseFillsTheServerBoxWithThisMachine()
-        Dim main = StartProgram()
-        Try
-            Click(main.BrowseCommand)
-            Assert.Equal(Environment.MachineName, main.ConnectionServer.Text)
-            Connect(main, main.ConnectionServer.Text)
-            Assert.True(main.DisconnectCommand.Enabled)
-            Click(main.CatalogCommand, Answer(Of DBNamesForm)(Sub(f)
-                                                                  Assert.Equal(Environment.MachineName, f.ServerNameText.Text)
-                                                                  Assert.False(f.IsLocalCheck.Checked)
-                                                                  f.OKCommand.PerformClick()
-                                                              End Sub))
-        Finally
-            Quit(main)
-        End Try
+        Click(Main.BrowseCommand)
+        Assert.Equal(Environment.MachineName, Main.ConnectionServer.Text)
+        Connect(Main, Main.ConnectionServer.Text)
+        Assert.True(Main.DisconnectCommand.Enabled)
+        Click(Main.CatalogCommand, Answer(Of DBNamesForm)(Sub(f)
+                                                              Assert.Equal(Environment.MachineName, f.ServerNameText.Text)
+                                                              Assert.False(f.IsLocalCheck.Checked)
+                                                              f.OKCommand.PerformClick()
+                                                          End Sub))
     End Sub
 
     <Fact>

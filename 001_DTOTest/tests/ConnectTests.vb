@@ -1,4 +1,5 @@
 Public Class ConnectTests
+    Inherits ProgramTest
 
     Private Shared Function Usable(ByVal main As DTOTestForm) As String()
         Return (From c In main.Controls.Cast(Of Control)().Concat(main.DTOAdminFrame.Controls.Cast(Of Control)())
@@ -8,62 +9,42 @@ Public Class ConnectTests
 
     <Fact>
     Public Sub StartsDisconnected()
-        Dim main = StartProgram()
-        Try
-            Assert.Equal({"BrowseCommand", "CancelCommand", "ConnectionServer", "OKCommand"}, Usable(main))
-            Run(Sub() main.ConnectionServer.Text = "localhost")
-            Assert.True(main.ConnectCommand.Enabled)
-        Finally
-            Quit(main)
-        End Try
+        Assert.Equal({"BrowseCommand", "CancelCommand", "ConnectionServer", "OKCommand"}, Usable(Main))
+        Run(Sub() Main.ConnectionServer.Text = "localhost")
+        Assert.True(Main.ConnectCommand.Enabled)
     End Sub
 
     <Fact>
     Public Sub ConnectsThenDisconnects()
-        Dim main = StartProgram()
-        Try
-            Connect(main, "localhost")
-            Assert.Empty(Said)
-            Assert.False(main.ConnectCommand.Enabled)
-            Assert.False(main.BrowseCommand.Enabled)
-            Assert.True(main.DisconnectCommand.Enabled)
-            Assert.True(main.CatalogCommand.Enabled)
-            Assert.True(main.CopyDatabase.Enabled)
-            Assert.True(main.CategoryText.Enabled)
+        Connect(Main, "localhost")
+        Assert.Empty(Said)
+        Assert.False(Main.ConnectCommand.Enabled)
+        Assert.False(Main.BrowseCommand.Enabled)
+        Assert.True(Main.DisconnectCommand.Enabled)
+        Assert.True(Main.CatalogCommand.Enabled)
+        Assert.True(Main.CopyDatabase.Enabled)
+        Assert.True(Main.CategoryText.Enabled)
 
-            Click(main.DisconnectCommand)
-            Assert.Equal({"BrowseCommand", "CancelCommand", "ConnectCommand", "ConnectionServer", "OKCommand"}, Usable(main))
-        Finally
-            Quit(main)
-        End Try
+        Click(Main.DisconnectCommand)
+        Assert.Equal({"BrowseCommand", "CancelCommand", "ConnectCommand", "ConnectionServer", "OKCommand"}, Usable(Main))
     End Sub
 
     <Fact>
     Public Sub UnknownServerStaysDisconnected()
-        Dim main = StartProgram()
-        Try
-            Connect(main, "nosuchserver")
-            Assert.Equal({"Error: Could not connect to server named: 'nosuchserver'"}, Said)
-            Assert.True(main.ConnectCommand.Enabled)
-            Assert.False(main.DisconnectCommand.Enabled)
-        Finally
-            Quit(main)
-        End Try
+        Connect(Main, "nosuchserver")
+        Assert.Equal({"Error: Could not connect to server named: 'nosuchserver'"}, Said)
+        Assert.True(Main.ConnectCommand.Enabled)
+        Assert.False(Main.DisconnectCommand.Enabled)
     End Sub
 
     <Fact>
     Public Sub CancelledLoginDoesNotConnect()
-        Dim main = StartProgram()
-        Try
-            Run(Sub()
-                    main.ConnectionServer.Text = "localhost"
-                    main.ConnectCommand.PerformClick()
-                End Sub, Answer(Of ConnectForm)(Sub(f) f.CancelCommand.PerformClick()))
-            Assert.True(main.ConnectCommand.Enabled)
-            Assert.False(main.DisconnectCommand.Enabled)
-        Finally
-            Quit(main)
-        End Try
+        Run(Sub()
+                Main.ConnectionServer.Text = "localhost"
+                Main.ConnectCommand.PerformClick()
+            End Sub, Answer(Of ConnectForm)(Sub(f) f.CancelCommand.PerformClick()))
+        Assert.True(Main.ConnectCommand.Enabled)
+        Assert.False(Main.DisconnectCommand.Enabled)
     End Sub
 End Class
 

@@ -1,12 +1,8 @@
-''' <summary>Each test starts the program and connects to localhost; at its end it disconnects and closes.</summary>
-Public MustInherit Class ConnectedTest
+''' <summary>Each test starts the program; at its end it disconnects, when connected, and closes.</summary>
+Public MustInherit Class ProgramTest
     Implements IDisposable
 
     Friend ReadOnly Main As DTOTestForm = StartProgram()
-
-    Protected Sub New()
-        Connect(Main, "localhost")
-    End Sub
 
     Protected Overridable Sub Finish()
     End Sub
@@ -14,5 +10,14 @@ Public MustInherit Class ConnectedTest
     Public Sub Dispose() Implements IDisposable.Dispose
         Finish()
         Quit(Main)
+    End Sub
+End Class
+
+''' <summary>Each test starts the program connected to localhost.</summary>
+Public MustInherit Class ConnectedTest
+    Inherits ProgramTest
+
+    Protected Sub New()
+        Connect(Main, "localhost")
     End Sub
 End Class
