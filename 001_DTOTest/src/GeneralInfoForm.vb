@@ -144,6 +144,7 @@ Friend Class GeneralInfoForm
 
 		lvcheadProtocol.Add("Property", 2700)
 		lvcheadProtocol.Add("Value", 2700)
+		lvcheadProtocol = Me.BottomListView.Columns
 		lvcheadProtocol.Add("Protocol Id", 1200)
 		lvcheadProtocol.Add("Total Requests Processed", 1500)
 		lvcheadProtocol.Add("Current Remote Sessions", 1500)
@@ -187,6 +188,7 @@ Friend Class GeneralInfoForm
 			Dim lProtocolStats As DtoProtocolStats
 			lProtocolStats = lCommStat.ProtocolStats
 			If Not (lProtocolStats Is Nothing) Then
+				lvItems = Me.BottomListView.Items
 				lvItems.Clear()
 				For Each ps In lProtocolStats
 					' Str reserves a leading position for the sign, so non-negative values come
@@ -235,6 +237,7 @@ Friend Class GeneralInfoForm
 		lvcheadClient.Add("Connection Number", 1200)
 		lvcheadClient.Add("BTRV Id", 1200)
 		lvcheadClient.Add("User Name", 1200)
+		lvcheadClient = Me.BottomListView.Columns
 		lvcheadClient.Add("File Name", 2700)
 		lvcheadClient.Add("Open Mode", 1800)
 		lvcheadClient.Add("Lock Type", 1200)

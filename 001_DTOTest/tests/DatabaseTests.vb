@@ -73,10 +73,16 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
-    Public Sub ProtocolListsEachWayIn()
+    Public Sub ProtocolListsTheFiguresAboveAndEachWayInBelow()
         Monitor(Main.ProtocolCommand, Sub(f)
-                                          Dim rows = Driver.Rows(f.TopListView)
+                                          Dim figures = Driver.Rows(f.TopListView)
+                                          Dim rows = Driver.Rows(f.BottomListView)
                                           Assert.Equal("Protocol Info", f.Text)
+                                          Assert.Equal(2, f.TopListView.Columns.Count)
+                                          Assert.Equal(12, figures.Count)
+                                          Assert.Equal("Current Active Threads | 1", figures(6))
+                                          Assert.Equal("Number of Protocols | 2", figures(11))
+                                          Assert.Equal(4, f.BottomListView.Columns.Count)
                                           Assert.Equal(2, rows.Count)
                                           Assert.Matches("^ 1 \|  [1-9]\d* \|  1 \|  [1-9]\d*$", rows(0))
                                           Assert.Matches("^ 2 \|  \d+ \|  0 \|  \d+$", rows(1))
@@ -84,14 +90,16 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
-    Public Sub ClientInfoShowsClientsAndDisconnectsOne()
-        ' Another program connects through the host name.
+    Public Sub ClientInfoShowsTheClientsHoldingFilesAndDisconnectsThem()
+        ' Another program connects through the host name and holds SAMPLEDB open.
         Dim other As New DTOLib2.DtoSession
         Try
             other.Connect(Environment.MachineName, "other", "")
+            Dim sample As New DTOLib2.DtoDatabase With {.Name = "SAMPLEDB", .Session = other}
+            sample.Open()
             Monitor(Main.ClientInfoCommand, Sub(f)
-                                                Dim users = f.TopListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(17).Text).ToList()
-                                                Assert.Equal({"admin", "other"}, users)
+                                                Dim users = Function() f.TopListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(17).Text).ToList()
+                                                Assert.Equal({"admin", "other"}, users())
                                                 Assert.Equal("localhost", f.TopListView.Items(0).SubItems(4).Text)
                                                 Assert.Equal(Environment.MachineName, f.TopListView.Items(1).SubItems(4).Text)
                                                 ClickRow(f.TopListView, 0)
@@ -100,11 +108,20 @@ Public Class MonitorTests
                                                               "C:\DATA\DEMODATA\INDEX.DDF | Normal | None | None | None"}, Rows(f.BottomListView))
                                                 f.TopListView.Items(0).Selected = False
                                                 ClickRow(f.TopListView, 1)
-                                                Assert.Empty(Rows(f.BottomListView))
+                                                Assert.Equal("C:\DATA\SAMPLEDB\INDEX.DDF | Normal | None | None | None", Rows(f.BottomListView)(2))
                                                 f.DisconnectCommand.PerformClick()
-                                                Assert.Equal({"admin"}, f.TopListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(17).Text))
-                                                Assert.Equal(23, f.TopListView.Columns.Count)
+                                                Assert.Equal({"admin"}, users())
+                                                Assert.Equal(18, f.TopListView.Columns.Count)
+                                                Assert.Equal(5, f.BottomListView.Columns.Count)
+                                                ClickRow(f.TopListView, 0)
+                                                f.DisconnectCommand.PerformClick()
+                                                Assert.Empty(users())
+                                                Assert.False(f.DisconnectCommand.Enabled)
                                             End Sub)
+            Assert.Empty(Said)
+            Click(Main.CloseDatabase)
+            Assert.Equal({"Error: Close Database Failed: The database is not open."}, Said)
+            Click(Main.OpenDatabase)
         Finally
             other.Disconnect()
         End Try
@@ -123,6 +140,7 @@ Public Class MonitorTests
         Assert.Equal(20, rows.Count)
         Assert.Contains("Current Files In Use | 0", rows)
         Assert.Contains("Current Handles In Use | 0", rows)
+        Assert.Contains("Current Clients | 0", rows)
         Click(Main.OpenDatabase)
     End Sub
 

@@ -94,6 +94,14 @@ Friend Module Engine
         Return Array.ConvertAll(DdfNames, Function(n) db.DdfPath.TrimEnd("\"c) & "\" & n)
     End Function
 
+    ''' <summary>
+    ''' The engine's clients: the connected sessions that hold files open, that is have a database
+    ''' open. A session that only administers the engine is no client.
+    ''' </summary>
+    Friend Function Clients() As List(Of DtoSession)
+        Return Sessions.FindAll(Function(s) s.Opens.Count > 0)
+    End Function
+
     Friend Function SessionCount(ByVal way As Integer) As Integer
         Return Sessions.FindAll(Function(s) s.Way = way).Count
     End Function
@@ -107,19 +115,20 @@ Friend Module Engine
     End Function
 
     ''' <summary>
-    ''' The open files, each with one handle per open of a session that holds it.
+    ''' The open files, each with one handle per open of a client that holds it.
     ''' </summary>
     Friend Function OpenFiles() As DtoOpenFiles
         Dim files As New DtoOpenFiles
-        For i As Integer = 0 To Sessions.Count - 1
-            For Each o As DtoSQLClient In Sessions(i).Opens
+        Dim holders As List(Of DtoSession) = Clients()
+        For i As Integer = 0 To holders.Count - 1
+            For Each o As DtoSQLClient In holders(i).Opens
                 For Each path As String In DdfFiles(o.Database)
                     Dim f As DtoOpenFile = files.Items().Find(Function(x) String.Equals(x.FileName, path, StringComparison.OrdinalIgnoreCase))
                     If f Is Nothing Then
                         f = New DtoOpenFile With {.FileName = path, .TimeStamp = o.ConnectTime}
                         files.Items().Add(f)
                     End If
-                    f.FileHandles.Items().Add(New DtoFileHandle With {.ClientIndex = i + 1, .UserName = Sessions(i).Login})
+                    f.FileHandles.Items().Add(New DtoFileHandle With {.ClientIndex = i + 1, .UserName = holders(i).Login})
                 Next
             Next
         Next
@@ -134,7 +143,7 @@ Friend Module Engine
     ''' Called after each change that can raise a count, so the peaks are the highest seen.
     ''' </summary>
     Friend Sub Changed()
-        PeakClients = Math.Max(PeakClients, Sessions.Count)
+        PeakClients = Math.Max(PeakClients, Clients().Count)
         PeakFiles = Math.Max(PeakFiles, OpenFiles().Count)
         PeakHandles = Math.Max(PeakHandles, HandleCount())
         For way As Integer = 0 To 1

@@ -7,11 +7,11 @@ Public Class DtoMonitor
         End Get
     End Property
 
-    ''' <summary>One client per connected session.</summary>
+    ''' <summary>One client per connected session that holds files open.</summary>
     Public ReadOnly Property MkdeClients() As DtoMkdeClients
         Get
             MkdeClients = New DtoMkdeClients
-            For Each s As DtoSession In Sessions
+            For Each s As DtoSession In Clients()
                 MkdeClients.Items().Add(New DtoMkdeClient(s))
             Next
         End Get
@@ -29,9 +29,9 @@ Public Class DtoMonitor
         End Get
     End Property
 
-    ' Usage: each session is one client, served by one thread; nothing here takes a lock or
-    ' begins a transaction.
-    Public ReadOnly CurLicensesInUse As Integer = Sessions.Count
+    ' Usage: each client takes one license and is served by one thread; nothing here takes a lock
+    ' or begins a transaction.
+    Public ReadOnly CurLicensesInUse As Integer = Clients().Count
     Public ReadOnly PeakLicensesInUse As Integer = Engine.PeakClients
     Public ReadOnly MaxLicenses As Integer = Engine.MaxClients
     Public ReadOnly CurFilesInUse As Integer = Engine.OpenFiles().Count
@@ -43,10 +43,10 @@ Public Class DtoMonitor
     Public ReadOnly CurTransInUse As Integer = 0
     Public ReadOnly PeakTransInUse As Integer = 0
     Public ReadOnly MaxTrans As Integer = Engine.MaxTrans
-    Public ReadOnly CurClients As Integer = Sessions.Count
+    Public ReadOnly CurClients As Integer = Clients().Count
     Public ReadOnly PeakClients As Integer = Engine.PeakClients
     Public ReadOnly MaxClients As Integer = Engine.MaxClients
-    Public ReadOnly CurThreads As Integer = Sessions.Count
+    Public ReadOnly CurThreads As Integer = Clients().Count
     Public ReadOnly PeakThreads As Integer = Engine.PeakClients
     Public ReadOnly MaxThreads As Integer = Engine.MaxThreads
     Public ReadOnly CurLocksInUse As Integer = 0
@@ -77,7 +77,7 @@ Public Class DtoCommStat
     Public ReadOnly MaxQueuedRequests As Integer = Engine.MaxQueuedRequests
     Public ReadOnly CurRemoteSessions As Integer = SessionCount(1)
     Public ReadOnly MaxRemoteSessions As Integer = Engine.MaxClients
-    Public ReadOnly CurActiveThreads As Integer = Sessions.Count
+    Public ReadOnly CurActiveThreads As Integer = Clients().Count
     Public ReadOnly PeakActiveThreads As Integer = PeakClients
     Public ReadOnly MaxActiveThreads As Integer = Engine.MaxThreads
     Public ReadOnly TotalTimeOuts As Integer = 0
@@ -123,9 +123,13 @@ Public Class DtoMkdeClient
         Next
     End Sub
 
-    ''' <summary>Ends the client's session and closes what it had open.</summary>
+    ''' <summary>
+    ''' Closes what the client holds: its open databases, with their file handles and SQL
+    ''' connections. Its session stays connected.
+    ''' </summary>
     Public Function Disconnect() As dtoResult
-        Return m_session.Disconnect()
+        m_session.Opens.Clear()
+        Return dtoResult.dtoOK
     End Function
 End Class
 
