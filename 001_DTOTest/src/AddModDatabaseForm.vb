@@ -74,7 +74,7 @@ Friend Class AddModDatabaseForm
 		Dim lstItem As System.Windows.Forms.ListView.ColumnHeaderCollection
 		
 		lstItem = DataLocationsListView.Columns
-        lstItem.Add("Data Locations:", 2700)
+        lstItem.Add("Data Locations:", 180)
 
 		' Starts as cancelled, so closing the window any other way than OK reports a cancel.
 		m_userCancelled = True

@@ -59,8 +59,8 @@ Partial Friend Class CategoriesListForm
 
         CategoriesListView.FullRowSelect = True
 
-		Call ListColumns.Add("Category ID", 1200)
-        Call ListColumns.Add("Category Name", 2700)
+		Call ListColumns.Add("Category ID", 80)
+        Call ListColumns.Add("Category Name", 180)
 
         ' A null collection is taken as denied access: the warning shows and the list stays empty.
         Cats = Session.Categories

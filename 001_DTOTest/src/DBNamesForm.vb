@@ -174,7 +174,7 @@ Friend Partial Class DBNamesForm
 
         ' The collection is the list view's own columns, so Add puts the header on the control.
         cha = Me.DataLocationsListView.Columns
-        Call cha.Add("Data Locations:", 2700)
+        Call cha.Add("Data Locations:", 180)
 
     End Sub
     Private Sub ModifyCommand_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ModifyCommand.Click
@@ -183,6 +183,7 @@ Friend Partial Class DBNamesForm
         Dim cnt As Short
         Dim flags As Integer
 
+        If DatabaseCombo.SelectedIndex = -1 Then Exit Sub
         form = AddModDatabaseForm.DefInstance
         form.CreateDDFCheck.Visible = False
         form.BoundCheck.CheckState = BoundCheck.CheckState

@@ -36,9 +36,9 @@ Friend Class DSNForm
 
         lstHeaders = DSNListView.Columns
         DSNListView.FullRowSelect = True
-        lstHeaders.Add("dsnName", 1500)
-        lstHeaders.Add("dsnDesc", 2250)
-        lstHeaders.Add("dsnDBQ", 1500)
+        lstHeaders.Add("dsnName", 100)
+        lstHeaders.Add("dsnDesc", 150)
+        lstHeaders.Add("dsnDBQ", 100)
 
         objDSNs = Session.DSNs
         ' Nothing means the session's rights don't allow reading data sources. The warning shows

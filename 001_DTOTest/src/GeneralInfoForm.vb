@@ -76,22 +76,22 @@ Friend Class GeneralInfoForm
 		Dim lvItem As ListViewItem
 		Dim lvItems As ListView.ListViewItemCollection
 
-		lvcheadFile.Add("File Name", 3000)
-		lvcheadFile.Add("Locks Flag", 1200)
-		lvcheadFile.Add("Trans Flag", 1200)
-		lvcheadFile.Add("TTS Flag", 1200)
-		lvcheadFile.Add("Continuous Ops Flag", 1200)
-		lvcheadFile.Add("Referential Intg Flag", 1200)
-		lvcheadFile.Add("Active Cursors", 1200)
-		lvcheadFile.Add("Page Size", 1200)
-		lvcheadFile.Add("Open Time Stamp", 2700)
+		lvcheadFile.Add("File Name", 200)
+		lvcheadFile.Add("Locks Flag", 80)
+		lvcheadFile.Add("Trans Flag", 80)
+		lvcheadFile.Add("TTS Flag", 80)
+		lvcheadFile.Add("Continuous Ops Flag", 80)
+		lvcheadFile.Add("Referential Intg Flag", 80)
+		lvcheadFile.Add("Active Cursors", 80)
+		lvcheadFile.Add("Page Size", 80)
+		lvcheadFile.Add("Open Time Stamp", 180)
 
-		lvcheadFileHandle.Add("Client Index", 1200)
-		lvcheadFileHandle.Add("Open Mode", 1200)
-		lvcheadFileHandle.Add("Lock Type", 1200)
-		lvcheadFileHandle.Add("Wait State", 1200)
-		lvcheadFileHandle.Add("Trans State", 1200)
-		lvcheadFileHandle.Add("User Name", 1500)
+		lvcheadFileHandle.Add("Client Index", 80)
+		lvcheadFileHandle.Add("Open Mode", 80)
+		lvcheadFileHandle.Add("Lock Type", 80)
+		lvcheadFileHandle.Add("Wait State", 80)
+		lvcheadFileHandle.Add("Trans State", 80)
+		lvcheadFileHandle.Add("User Name", 100)
 
 		' m_dtosession must already be set by InitSession before this runs.
 		With m_dtosession.Monitor
@@ -142,13 +142,13 @@ Friend Class GeneralInfoForm
 		' list.
 		lvItems = Me.TopListView.Items
 
-		lvcheadProtocol.Add("Property", 2700)
-		lvcheadProtocol.Add("Value", 2700)
+		lvcheadProtocol.Add("Property", 180)
+		lvcheadProtocol.Add("Value", 180)
 		lvcheadProtocol = Me.BottomListView.Columns
-		lvcheadProtocol.Add("Protocol Id", 1200)
-		lvcheadProtocol.Add("Total Requests Processed", 1500)
-		lvcheadProtocol.Add("Current Remote Sessions", 1500)
-		lvcheadProtocol.Add("Peak Remote Sessions", 1500)
+		lvcheadProtocol.Add("Protocol Id", 80)
+		lvcheadProtocol.Add("Total Requests Processed", 100)
+		lvcheadProtocol.Add("Current Remote Sessions", 100)
+		lvcheadProtocol.Add("Peak Remote Sessions", 100)
 
 		Me.Text = "Protocol Info"
 
@@ -182,7 +182,7 @@ Friend Class GeneralInfoForm
 			lvitemProtcl = lvItems.Add("Total Recoveries")
 			lvitemProtcl.SubItems.Add(lCommStat.TotalRecoveries)
 			lvitemProtcl = lvItems.Add("Number of Protocols")
-			lvitemProtcl.SubItems.Add(lCommStat.ProtocolStats.Count)
+			lvitemProtcl.SubItems.Add(If(lCommStat.ProtocolStats Is Nothing, 0, lCommStat.ProtocolStats.Count))
 
 			'Initialize the ListView with settings of DtoProtocolStat objects
 			Dim lProtocolStats As DtoProtocolStats
@@ -219,30 +219,30 @@ Friend Class GeneralInfoForm
 
 
 		'Create coloumns in the list view
-		lvcheadClient.Add("Service Agent Id", 1200)
-		lvcheadClient.Add("Task Number", 1200)
-		lvcheadClient.Add("Client Site", 1200)
-		lvcheadClient.Add("Client Platform", 1200)
-		lvcheadClient.Add("Net Address", 1200)
-		lvcheadClient.Add("Num Cursors", 1200)
-		lvcheadClient.Add("Records Deleted", 1200)
-		lvcheadClient.Add("Records Updated", 1200)
-		lvcheadClient.Add("Records Inserted", 1200)
-		lvcheadClient.Add("Records Read", 1200)
-		lvcheadClient.Add("Disk Accesses", 1200)
-		lvcheadClient.Add("Cache Accesses", 1200)
-		lvcheadClient.Add("Current Locks", 1200)
-		lvcheadClient.Add("Trans State", 1200)
-		lvcheadClient.Add("Trans Level", 1200)
-		lvcheadClient.Add("Connection Number", 1200)
-		lvcheadClient.Add("BTRV Id", 1200)
-		lvcheadClient.Add("User Name", 1200)
+		lvcheadClient.Add("Service Agent Id", 80)
+		lvcheadClient.Add("Task Number", 80)
+		lvcheadClient.Add("Client Site", 80)
+		lvcheadClient.Add("Client Platform", 80)
+		lvcheadClient.Add("Net Address", 80)
+		lvcheadClient.Add("Num Cursors", 80)
+		lvcheadClient.Add("Records Deleted", 80)
+		lvcheadClient.Add("Records Updated", 80)
+		lvcheadClient.Add("Records Inserted", 80)
+		lvcheadClient.Add("Records Read", 80)
+		lvcheadClient.Add("Disk Accesses", 80)
+		lvcheadClient.Add("Cache Accesses", 80)
+		lvcheadClient.Add("Current Locks", 80)
+		lvcheadClient.Add("Trans State", 80)
+		lvcheadClient.Add("Trans Level", 80)
+		lvcheadClient.Add("Connection Number", 80)
+		lvcheadClient.Add("BTRV Id", 80)
+		lvcheadClient.Add("User Name", 80)
 		lvcheadClient = Me.BottomListView.Columns
-		lvcheadClient.Add("File Name", 2700)
-		lvcheadClient.Add("Open Mode", 1800)
-		lvcheadClient.Add("Lock Type", 1200)
-		lvcheadClient.Add("Wait State", 1200)
-		lvcheadClient.Add("Trans State", 1200)
+		lvcheadClient.Add("File Name", 180)
+		lvcheadClient.Add("Open Mode", 120)
+		lvcheadClient.Add("Lock Type", 80)
+		lvcheadClient.Add("Wait State", 80)
+		lvcheadClient.Add("Trans State", 80)
 
 		With Me.m_dtosession.Monitor
 			Dim lvar As Short
@@ -283,8 +283,8 @@ Friend Class GeneralInfoForm
 
 		lvItems = Me.TopListView.Items
 
-		lvcheadUsage.Add("Property", 2700)
-		lvcheadUsage.Add("Value", 2700)
+		lvcheadUsage.Add("Property", 180)
+		lvcheadUsage.Add("Value", 180)
 
 		DefInstance.Text = "Usage Info"
 
@@ -506,12 +506,11 @@ Friend Class GeneralInfoForm
     End Function
 
     ''' <summary>
-    ''' Only the exact value 89 gives "Yes"; every other value, including zero and negatives, gives
-    ''' "No".
+    ''' Any nonzero value gives "Yes"; zero gives "No".
     ''' </summary>
     Private Function ExpandBool(ByRef A As Integer) As String
-        'Returns 'Yes' if the parameter is 89 and 'No' otherwise
-        ExpandBool = IIf(A = 89, "Yes", "No")
+        'Returns 'Yes' if the parameter is nonzero and 'No' otherwise
+        ExpandBool = IIf(A <> 0, "Yes", "No")
     End Function
 
     Private Sub DisconnectCommand_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DisconnectCommand.Click
@@ -521,6 +520,7 @@ Friend Class GeneralInfoForm
 
         Dim lClient As DtoMkdeClient
 
+        If Me.TopListView.SelectedItems.Count = 0 Then Exit Sub
         lClient = GetCurrentClient(CInt(Me.TopListView.SelectedItems.Item(0).Text))
         ' The lists are cleared and rebuilt after the disconnect so the disconnected client and
         ' its handles no longer appear.

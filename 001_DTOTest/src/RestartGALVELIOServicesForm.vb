@@ -44,9 +44,15 @@ Friend Class RestartGALVELIOServicesForm
 	''' </summary>
 	Dim m_session As DtoSession = New DTOLib2.DtoSessionClass
 	Dim m_cancel As Boolean
+	Dim m_running As Boolean
 
 	Private Sub RestartGALVELIOServicesForm_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+		' Activated comes again when the window regains the focus, also during DoIt's waits, so a
+		' sequence that is running is not started again.
+		If m_running Then Exit Sub
+		m_running = True
 		Me.DoIt()
+		m_running = False
 	End Sub
 
 	Public Sub Init(ByRef Session As DtoSession)
@@ -56,9 +62,10 @@ Friend Class RestartGALVELIOServicesForm
 	''' <summary>
 	''' Stops relational and then transactional, and starts them in the opposite order. Each wait
 	''' polls Status with no timeout, so a service that never reaches the awaited value keeps its
-	''' loop polling.
+	''' loop polling until Cancel, which ends the sequence where it stands.
 	''' </summary>
 	Private Sub DoIt()
+		m_cancel = False
 		Me.Refresh()
 		' Each poll adds 1, so the bar fills only after 1,000,000 polls; for example, 250,000
 		' polls show a quarter. After each wait it is forced to Maximum.
@@ -68,34 +75,37 @@ Friend Class RestartGALVELIOServicesForm
 		m_session.Services.StopRelational()
 		Me.ProgressBar.Value = 0
 		Me.UpdateAll()
-		Do While m_session.Services.Status(DTOLib2.dtoServiceID.dtoServiceRelational) <> 0
+		Do While Not m_cancel AndAlso m_session.Services.Status(DTOLib2.dtoServiceID.dtoServiceRelational) <> 0
 			Me.UpdateAll()
 		Loop 
 		Me.ProgressBar.Value = Me.ProgressBar.Maximum
 		Me.UpdateAll()
+		If m_cancel Then Exit Sub
 		Me.Label.Text = "Stopping Pervasive.SQL 2000 Transactional Service..."
 		m_session.Services.StopTransactional()
 		Me.ProgressBar.Value = 0
 		Me.UpdateAll()
-		Do While m_session.Services.Status(DTOLib2.dtoServiceID.dtoServiceTransactional) <> 0
+		Do While Not m_cancel AndAlso m_session.Services.Status(DTOLib2.dtoServiceID.dtoServiceTransactional) <> 0
 			Me.UpdateAll()
 		Loop 
 		Me.ProgressBar.Value = Me.ProgressBar.Maximum
 		Me.UpdateAll()
+		If m_cancel Then Exit Sub
 		Me.Label.Text = "Starting Pervasive.SQL 2000 Transactional Service..."
 		m_session.Services.StartTransactional()
 		Me.ProgressBar.Value = 0
 		Me.UpdateAll()
-		Do While m_session.Services.Status(DTOLib2.dtoServiceID.dtoServiceTransactional) <> 3
+		Do While Not m_cancel AndAlso m_session.Services.Status(DTOLib2.dtoServiceID.dtoServiceTransactional) <> 3
 			Me.UpdateAll()
 		Loop 
 		Me.ProgressBar.Value = Me.ProgressBar.Maximum
 		Me.UpdateAll()
+		If m_cancel Then Exit Sub
 		Me.Label.Text = "Starting Pervasive.SQL 2000 Relational Service..."
 		m_session.Services.StartRelational()
 		Me.ProgressBar.Value = 0
 		Me.UpdateAll()
-		Do While m_session.Services.Status(DTOLib2.dtoServiceID.dtoServiceRelational) <> 3
+		Do While Not m_cancel AndAlso m_session.Services.Status(DTOLib2.dtoServiceID.dtoServiceRelational) <> 3
 			Me.UpdateAll()
 		Loop 
 		Me.ProgressBar.Value = Me.ProgressBar.Maximum

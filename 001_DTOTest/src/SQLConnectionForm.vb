@@ -52,22 +52,22 @@ Partial Friend Class SQLConnectionForm
 	Private Sub SQLConnectionForm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' This collection is the list view's own columns, so adding here adds to
         ' SQLConnectionListView. Load and DisplayProperties both rebuild the same ten columns, and
-        ' whichever runs last sets the widths (Host Name 900 or 450).
+        ' whichever runs last sets the widths (Host Name 60 or 30).
         Dim columns As System.Windows.Forms.ListView.ColumnHeaderCollection = SQLConnectionListView.Columns
 
         SQLConnectionListView.FullRowSelect = True
         SQLConnectionListView.Columns.Clear()
 
-        columns.Add("Host Name", 900)
-        columns.Add("DSN", 1200)
-        columns.Add("App Desc", 3000)
-        columns.Add("IP", 1500)
-        columns.Add("User Name", 1200)
-        columns.Add("Status", 1200)
-        columns.Add("Current Status Time", 1500)
-        columns.Add("Connect Time", 1200)
-        columns.Add("Process Id", 1200)
-        columns.Add("Thread Id", 1200)
+        columns.Add("Host Name", 60)
+        columns.Add("DSN", 80)
+        columns.Add("App Desc", 200)
+        columns.Add("IP", 100)
+        columns.Add("User Name", 80)
+        columns.Add("Status", 80)
+        columns.Add("Current Status Time", 100)
+        columns.Add("Connect Time", 80)
+        columns.Add("Process Id", 80)
+        columns.Add("Thread Id", 80)
 	End Sub
 	
 	Public Sub InitSession(ByRef Session As DTOLib2.DtoSession)
@@ -92,16 +92,16 @@ Partial Friend Class SQLConnectionForm
         SQLConnectionListView.Columns.Clear()
 
         ' Column order must match the order of the sub-items added in the loop below.
-        columns.Add("Host Name", 450)
-        columns.Add("DSN", 1200)
-        columns.Add("App Desc", 3000)
-        columns.Add("IP", 1500)
-        columns.Add("User Name", 1200)
-        columns.Add("Status", 1200)
-        columns.Add("Current Status Time", 1500)
-        columns.Add("Connect Time", 1200)
-        columns.Add("Process Id", 1200)
-        columns.Add("Thread Id", 1200)
+        columns.Add("Host Name", 30)
+        columns.Add("DSN", 80)
+        columns.Add("App Desc", 200)
+        columns.Add("IP", 100)
+        columns.Add("User Name", 80)
+        columns.Add("Status", 80)
+        columns.Add("Current Status Time", 100)
+        columns.Add("Connect Time", 80)
+        columns.Add("Process Id", 80)
+        columns.Add("Thread Id", 80)
 
         For Each sqlClient In (m_sqlClients)
             Dim item As System.Windows.Forms.ListViewItem = SQLConnectionListView.Items.Add(sqlClient.HostName)
@@ -130,6 +130,7 @@ Partial Friend Class SQLConnectionForm
 		Dim rc As DTOLib2.dtoResult
 		Dim index As Short
 		index = GetIndexOfSelectedItem()
+		If index = 0 Then Exit Sub
 		
 		' Rows were added in collection order, so the 1-based row position doubles as the
 		' collection index.

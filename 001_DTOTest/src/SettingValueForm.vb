@@ -99,14 +99,15 @@ Friend Class SettingValueForm
 				TypeText.Text = "Single Select"
 			Case DTOLib2.dtoSettingType.dtoSettingTypeMultiSel
 				CheckListView.Visible = True
-				selhdrs.Add("Values", 3000)
+				selhdrs.Clear()
+				selhdrs.Add("Values", 200)
 				GetMultiSel()
 				TypeText.Text = "Multiple Select"
 		End Select
 	End Sub
 	
 	Private Sub GetBoolean()
-		BooleanCheck.CheckState = CInt(m_setting.Value)
+		BooleanCheck.Checked = CBool(m_setting.Value)
 		If CBool(m_setting.Value) Then
 			CurrentText.Text = m_setting.TrueString
 		Else

@@ -58,11 +58,11 @@ Friend Class SettingsListForm
 		Me.SettingsListView.FullRowSelect = True
 		mySettingListView = Me.SettingsListView.Items
 		mybool = False
-		myColumns.Add("ID", 450)
-		myColumns.Add("Rank", 1050)
-		myColumns.Add("Type", 1500)
-		myColumns.Add("Client/Server", 1200)
-		myColumns.Add("Setting Name", 1800)
+		myColumns.Add("ID", 30)
+		myColumns.Add("Rank", 70)
+		myColumns.Add("Type", 100)
+		myColumns.Add("Client/Server", 80)
+		myColumns.Add("Setting Name", 120)
 		Categories = Session.Categories
 		Count = Categories.Count
 		' The categories collection is indexed from 1 to Count.

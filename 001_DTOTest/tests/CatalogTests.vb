@@ -7,6 +7,7 @@ Public Class DSNTests
         Click(Main.DSNCommand, Answer(Of DSNForm)(Sub(f)
                                                       rows = Driver.Rows(f.DSNListView)
                                                       Assert.Equal(3, f.DSNListView.Columns.Count)
+                                                      Assert.True(Fits(f.DSNListView))
                                                       f.OKCommand.PerformClick()
                                                   End Sub))
         Assert.Contains("DEMODATA | Data source of DEMODATA | DEMODATA", rows)
@@ -112,6 +113,9 @@ Public Class CatalogTests
                     Assert.False(f.BoundCheck.Checked)
                     Assert.True(f.IntegrityCheck.Checked)
                     f.DeleteCommand.PerformClick()
+                    ' With nothing chosen, as in an empty catalog, Modify does nothing.
+                    f.DatabaseCombo.SelectedIndex = -1
+                    f.ModifyCommand.PerformClick()
                 End Sub, Fill("MODDB", "C:\MOD", True, "C:\MOD\DATA"),
                 Answer(Of AddModDatabaseForm)(Sub(a)
                                                   Assert.Equal("Modify Database", a.Text)

@@ -100,6 +100,8 @@ Public Class MonitorTests
             Monitor(Main.ClientInfoCommand, Sub(f)
                                                 Dim users = Function() f.TopListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(17).Text).ToList()
                                                 Assert.Equal({"admin", "other"}, users())
+                                                f.DisconnectCommand.PerformClick()
+                                                Assert.Equal({"admin", "other"}, users())
                                                 Assert.Equal("localhost", f.TopListView.Items(0).SubItems(4).Text)
                                                 Assert.Equal(Environment.MachineName, f.TopListView.Items(1).SubItems(4).Text)
                                                 ClickRow(f.TopListView, 0)
@@ -151,6 +153,8 @@ Public Class MonitorTests
                                                                                Assert.Single(rows)
                                                                                Assert.StartsWith(Environment.MachineName & " | DEMODATA | ", rows(0))
                                                                                Assert.Contains(" | localhost | admin | Idle | ", rows(0))
+                                                                               f.DisconnectCommand.PerformClick()
+                                                                               Assert.Single(Driver.Rows(f.SQLConnectionListView))
                                                                                f.SQLConnectionListView.Items(0).Selected = True
                                                                                f.DisconnectCommand.PerformClick()
                                                                                Assert.Empty(Driver.Rows(f.SQLConnectionListView))

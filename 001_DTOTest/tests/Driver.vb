@@ -85,6 +85,11 @@ Friend Module Driver
         GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Whether all columns of a list show side by side within it.</summary>
+    Friend Function Fits(ByVal list As ListView) As Boolean
+        Return list.Columns.Cast(Of ColumnHeader)().Sum(Function(c) c.Width) <= list.ClientSize.Width
+    End Function
+
     ''' <summary>Each row of a list as its texts joined by " | ".</summary>
     Friend Function Rows(ByVal list As ListView) As List(Of String)
         Return list.Items.Cast(Of ListViewItem)().Select(

@@ -6,6 +6,7 @@ Public Class CategoryListTests
         Dim rows As List(Of String) = Nothing
         Click(Main.DtoGetCategoryListCommand, Answer(Of CategoriesListForm)(Sub(f)
                                                                                 rows = Driver.Rows(f.CategoriesListView)
+                                                                                Assert.True(Fits(f.CategoriesListView))
                                                                                 ClickRow(f.CategoriesListView, 1)
                                                                                 f.OKCommand.PerformClick()
                                                                             End Sub))
@@ -159,14 +160,39 @@ Public Class SettingValueTests
     <Fact>
     Public Sub RestartServicesStopsAndStartsBoth()
         Dim restart As RestartGALVELIOServicesForm = Nothing
+        Dim during As String = Nothing
         ShowSetting("101", Sub(f)
                                restart = RestartGALVELIOServicesForm.DefInstance
                                f.RestartServicesCommand.PerformClick()
-                           End Sub, Answer(Of RestartGALVELIOServicesForm)(AddressOf Activate))
+                           End Sub, Answer(Of RestartGALVELIOServicesForm)(Sub(r)
+                                                                              ' The window is activated again while the first step waits.
+                                                                              r.BeginInvoke(Sub()
+                                                                                                Activate(r)
+                                                                                                during = r.Label.Text
+                                                                                            End Sub)
+                                                                              Activate(r)
+                                                                          End Sub))
+        Assert.StartsWith("Stopping", during)
+        Assert.EndsWith("relational Service...", during)
         Assert.False(restart.Visible)
         Assert.EndsWith("Relational Service...", restart.Label.Text)
         Assert.StartsWith("Starting", restart.Label.Text)
         Dim services As New DTOLib2.DtoServices
+        Assert.Equal(3, services.Status(DTOLib2.dtoServiceID.dtoServiceRelational))
+        Assert.Equal(3, services.Status(DTOLib2.dtoServiceID.dtoServiceTransactional))
+    End Sub
+
+    <Fact>
+    Public Sub RestartServicesCancelEndsTheSequenceAndTheNextRestartRunsWhole()
+        Dim services As New DTOLib2.DtoServices
+        ShowSetting("101", Sub(f) f.RestartServicesCommand.PerformClick(),
+                    Answer(Of RestartGALVELIOServicesForm)(Sub(r)
+                                                              r.BeginInvoke(Sub() r.CancelCmd.PerformClick())
+                                                              Activate(r)
+                                                          End Sub))
+        Assert.Equal(0, services.Status(DTOLib2.dtoServiceID.dtoServiceRelational))
+        Assert.Equal(3, services.Status(DTOLib2.dtoServiceID.dtoServiceTransactional))
+        ShowSetting("101", Sub(f) f.RestartServicesCommand.PerformClick(), Answer(Of RestartGALVELIOServicesForm)(AddressOf Activate))
         Assert.Equal(3, services.Status(DTOLib2.dtoServiceID.dtoServiceRelational))
         Assert.Equal(3, services.Status(DTOLib2.dtoServiceID.dtoServiceTransactional))
     End Sub
