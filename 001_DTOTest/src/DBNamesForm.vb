@@ -196,7 +196,7 @@ Friend Partial Class DBNamesForm
             form.DataLocationsListView.Items.Add(DataLocationsListView.Items(cnt).Text)
         Next cnt
 
-        Compatibility.VB6.Support.ShowForm(form, 1, Me)
+        Compatibility.VB6.Support.ShowForm(form, Compatibility.VB6.FormShowConstants.Modal, Me)
 
         If (Not form.m_userCancelled) Then
             m_db.DataPath = DeItemize(form.DataLocationsListView.Items)
@@ -226,7 +226,7 @@ Friend Partial Class DBNamesForm
 		form = AddModDatabaseForm.DefInstance
 
 		form.Text = "Add Database"
-		Compatibility.VB6.Support.ShowForm(form, 1, Me)
+		Compatibility.VB6.Support.ShowForm(form, Compatibility.VB6.FormShowConstants.Modal, Me)
 
 		If (Not form.m_userCancelled) Then
 

@@ -119,9 +119,8 @@ Friend Class GeneralInfoForm
 				DisplayFileHandlesInfo()
 
 			Else
-				' 48 is MsgBoxStyle.Exclamation. A Nothing collection is treated as a lack of
-				' rights, and the list keeps only its headers.
-				MsgBox("You don't have enough rights to access this property", 48, "Access Denied")
+				' A Nothing collection is treated as a lack of rights, and the list keeps only its headers.
+				MsgBox("You don't have enough rights to access this property", MsgBoxStyle.Exclamation, "Access Denied")
 			End If
 
 		End With
@@ -200,12 +199,12 @@ Friend Class GeneralInfoForm
 				Next ps
 
 			Else
-				MsgBox("ProtocolStats under DtoMkdeCommStat is not accessible", 48, "Access Denied")
+				MsgBox("ProtocolStats under DtoMkdeCommStat is not accessible", MsgBoxStyle.Exclamation, "Access Denied")
 			End If
 
 			Me.DisconnectCommand.Visible = False
 		Else
-			MsgBox("You don't have enough rights to access this property", 48, "Access Denied")
+			MsgBox("You don't have enough rights to access this property", MsgBoxStyle.Exclamation, "Access Denied")
 		End If
 
 	End Sub
@@ -266,7 +265,7 @@ Friend Class GeneralInfoForm
 					DisconnectCommand.Enabled = False
 				End If
 			Else
-				MsgBox("You don't have enough rights to access this property", 48, "Access Denied")
+				MsgBox("You don't have enough rights to access this property", MsgBoxStyle.Exclamation, "Access Denied")
 			End If
 		End With
 	End Sub
@@ -337,7 +336,7 @@ Friend Class GeneralInfoForm
             DisconnectCommand.Visible = False
 
         Else
-            MsgBox("You don't have enough rights to access this property", 48, "Access Denied")
+            MsgBox("You don't have enough rights to access this property", MsgBoxStyle.Exclamation, "Access Denied")
         End If
 
     End Sub
@@ -436,10 +435,10 @@ Friend Class GeneralInfoForm
                         lvitemHandle.SubItems.Add(lFileHandle.UserName)
                     Next lFileHandle
                 Else
-                    MsgBox("FileHandles property under DtoOpenFile not accessible", 48, "Access Denied")
+                    MsgBox("FileHandles property under DtoOpenFile not accessible", MsgBoxStyle.Exclamation, "Access Denied")
                 End If
             Else
-                MsgBox("OpenFile object under DtoOpenFiles collection not accessible", 48, "Access Denied")
+                MsgBox("OpenFile object under DtoOpenFiles collection not accessible", MsgBoxStyle.Exclamation, "Access Denied")
             End If
         End If
 
@@ -475,7 +474,7 @@ Friend Class GeneralInfoForm
                     lvitemHandle.SubItems.Add(Me.GetTransStateString(lClientHandle.TransState))
                 Next lClientHandle
             Else
-                MsgBox("MkdeClientHandles property under DtoMkdeClient not accessible", 48, "Access Denied")
+                MsgBox("MkdeClientHandles property under DtoMkdeClient not accessible", MsgBoxStyle.Exclamation, "Access Denied")
             End If
         End If
 

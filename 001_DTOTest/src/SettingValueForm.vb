@@ -237,7 +237,7 @@ Friend Class SettingValueForm
 	
 	
 	Private Sub RestartServicesCommand_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RestartServicesCommand.Click
-		VB6.ShowForm(RestartGALVELIOServicesForm.DefInstance, 1, Me)
+		VB6.ShowForm(RestartGALVELIOServicesForm.DefInstance, VB6.FormShowConstants.Modal, Me)
 		' The restart dialog is modal, so the setting is redisplayed after it closes.
 		DisplaySetting()
 	End Sub
