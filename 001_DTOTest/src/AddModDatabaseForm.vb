@@ -71,10 +71,10 @@ Friend Class AddModDatabaseForm
 	End Sub
 
 	Private Sub AddModDatabaseForm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		Dim lstItem As System.Windows.Forms.ListView.ColumnHeaderCollection
+		Dim lstHeaders As System.Windows.Forms.ListView.ColumnHeaderCollection
 		
-		lstItem = DataLocationsListView.Columns
-        lstItem.Add("Data Locations:", 180)
+		lstHeaders = DataLocationsListView.Columns
+        lstHeaders.Add("Data Locations:", 180)
 
 		' Starts as cancelled, so closing the window any other way than OK reports a cancel.
 		m_userCancelled = True

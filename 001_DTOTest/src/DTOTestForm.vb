@@ -310,17 +310,17 @@ Friend Class DTOTestForm
 
         ' The default instance can be reused between calls, so old lines are removed before new
         ' ones are added.
-        GetEngineInfoFrm.DefInstance.List1.Items.Clear()
-        GetEngineInfoFrm.DefInstance.List1.Items.Add(" ")
-        GetEngineInfoFrm.DefInstance.List1.Items.Add("        MajorVersion    :" & EngInfo.MajorVersion)
-        GetEngineInfoFrm.DefInstance.List1.Items.Add("        MinorVersion    :" & EngInfo.MinorVersion)
-        GetEngineInfoFrm.DefInstance.List1.Items.Add("        dbuApiVersion   :" & EngInfo.dbuApiVersion)
+        GetEngineInfoFrm.DefInstance.EngineInfoList.Items.Clear()
+        GetEngineInfoFrm.DefInstance.EngineInfoList.Items.Add(" ")
+        GetEngineInfoFrm.DefInstance.EngineInfoList.Items.Add("        MajorVersion    :" & EngInfo.MajorVersion)
+        GetEngineInfoFrm.DefInstance.EngineInfoList.Items.Add("        MinorVersion    :" & EngInfo.MinorVersion)
+        GetEngineInfoFrm.DefInstance.EngineInfoList.Items.Add("        dbuApiVersion   :" & EngInfo.dbuApiVersion)
         If EngInfo.IsServerEngine Then
-            GetEngineInfoFrm.DefInstance.List1.Items.Add("        Server Engine")
+            GetEngineInfoFrm.DefInstance.EngineInfoList.Items.Add("        Server Engine")
         Else
-            GetEngineInfoFrm.DefInstance.List1.Items.Add("        ClientEngine")
+            GetEngineInfoFrm.DefInstance.EngineInfoList.Items.Add("        ClientEngine")
         End If
-        GetEngineInfoFrm.DefInstance.List1.Items.Add("        ClientServerType:" & EngInfo.ServerClientType)
+        GetEngineInfoFrm.DefInstance.EngineInfoList.Items.Add("        ClientServerType:" & EngInfo.ServerClientType)
         VB6.ShowForm(GetEngineInfoFrm.DefInstance, VB6.FormShowConstants.Modal, Me)
         GetEngineInfoFrm.DefInstance.Close()
 

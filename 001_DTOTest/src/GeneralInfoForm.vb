@@ -37,7 +37,7 @@ Friend Class GeneralInfoForm
 	''' <summary>
 	''' Columns and rows are appended, never replaced, so this must run only against empty
 	''' ListViews. A second call on the same instance would add a second set of columns unless
-	''' Reset_Renamed clears them first.
+	''' ResetListViews clears them first.
 	''' </summary>
 	Public Sub InitSession(ByRef Session As DtoSession, ByRef fT As Short)
 
@@ -72,7 +72,7 @@ Friend Class GeneralInfoForm
 		Dim lvcheadFile As ListView.ColumnHeaderCollection = Me.TopListView.Columns
 		' These are the controls' own Columns, so the headers appear directly in the lists.
 		Dim lvcheadFileHandle As ListView.ColumnHeaderCollection = Me.BottomListView.Columns
-		Dim [of] As DtoOpenFile
+		Dim lOpenFile As DtoOpenFile
 		Dim lvItem As ListViewItem
 		Dim lvItems As ListView.ListViewItemCollection
 
@@ -99,17 +99,17 @@ Friend Class GeneralInfoForm
 			lOpenFiles = .OpenFiles
 			If Not (lOpenFiles Is Nothing) Then
 				lvItems = TopListView.Items
-				For Each [of] In lOpenFiles
-					lvItem = lvItems.Add([of].FileName)
-					lvItem.SubItems.Add([of].IsLocked)
-					lvItem.SubItems.Add([of].IsTrans)
-					lvItem.SubItems.Add([of].TTSFlag)
-					lvItem.SubItems.Add([of].ContinuousOps)
-					lvItem.SubItems.Add([of].ReferentialIntegrity)
-					lvItem.SubItems.Add([of].ActiveCursors)
-					lvItem.SubItems.Add([of].PageSize)
-					lvItem.SubItems.Add([of].TimeStamp)
-				Next [of]
+				For Each lOpenFile In lOpenFiles
+					lvItem = lvItems.Add(lOpenFile.FileName)
+					lvItem.SubItems.Add(lOpenFile.IsLocked)
+					lvItem.SubItems.Add(lOpenFile.IsTrans)
+					lvItem.SubItems.Add(lOpenFile.TTSFlag)
+					lvItem.SubItems.Add(lOpenFile.ContinuousOps)
+					lvItem.SubItems.Add(lOpenFile.ReferentialIntegrity)
+					lvItem.SubItems.Add(lOpenFile.ActiveCursors)
+					lvItem.SubItems.Add(lOpenFile.PageSize)
+					lvItem.SubItems.Add(lOpenFile.TimeStamp)
+				Next lOpenFile
 				' The Disconnect button applies only to clients, so it is hidden here.
 				' DisplayFileHandlesInfo then runs with no row selected yet and only clears the
 				' bottom list.
@@ -526,14 +526,14 @@ Friend Class GeneralInfoForm
         lClient.Disconnect()
 
         'Reset the ListViews
-        Reset_Renamed()
+        ResetListViews()
 
         'Reinitialize the ListViews
         InitClientInfo()
 
     End Sub
 
-    Private Sub Reset_Renamed()
+    Private Sub ResetListViews()
 
         'Reset both ListViews. Make the Disconnect button visible. Used after the
         'client is disconnected in response to a click on the Disconnect button

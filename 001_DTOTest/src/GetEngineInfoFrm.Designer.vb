@@ -13,8 +13,8 @@ Partial Class GetEngineInfoFrm
 	'Required by the Windows Form Designer
 	Private components As System.ComponentModel.IContainer
 	Public ToolTip1 As System.Windows.Forms.ToolTip
-	Public WithEvents List1 As System.Windows.Forms.ListBox
-	Public WithEvents Command1 As System.Windows.Forms.Button
+	Public WithEvents EngineInfoList As System.Windows.Forms.ListBox
+	Public WithEvents CloseCommand As System.Windows.Forms.Button
 	'NOTE: The following procedure is required by the Windows Form Designer
 	'It can be modified using the Windows Form Designer.
 	'Do not modify it using the code editor.
@@ -24,8 +24,8 @@ Partial Class GetEngineInfoFrm
 		Me.components = New System.ComponentModel.Container
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
 		ToolTip1.Active = True
-		Me.List1 = New System.Windows.Forms.ListBox
-		Me.Command1 = New System.Windows.Forms.Button
+		Me.EngineInfoList = New System.Windows.Forms.ListBox
+		Me.CloseCommand = New System.Windows.Forms.Button
 		Me.Text = "Get Engine Info."
 		Me.ClientSize = New System.Drawing.Size(305, 209)
 		Me.Location = New System.Drawing.Point(4, 23)
@@ -45,40 +45,40 @@ Partial Class GetEngineInfoFrm
 		Me.HelpButton = False
 		Me.WindowState = System.Windows.Forms.FormWindowState.Normal
 		Me.Name = "GetEngineInfoFrm"
-		Me.List1.Size = New System.Drawing.Size(289, 163)
-		Me.List1.Location = New System.Drawing.Point(8, 8)
-		Me.List1.TabIndex = 1
-		Me.List1.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.List1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-		Me.List1.BackColor = System.Drawing.SystemColors.Window
-		Me.List1.CausesValidation = True
-		Me.List1.Enabled = True
-		Me.List1.ForeColor = System.Drawing.SystemColors.WindowText
-		Me.List1.IntegralHeight = True
-		Me.List1.Cursor = System.Windows.Forms.Cursors.Default
-		Me.List1.SelectionMode = System.Windows.Forms.SelectionMode.One
-		Me.List1.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.List1.Sorted = False
-		Me.List1.TabStop = True
-		Me.List1.Visible = True
-		Me.List1.MultiColumn = False
-		Me.List1.Name = "List1"
-		Me.Command1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-		Me.Command1.Text = "Close"
-		Me.Command1.Size = New System.Drawing.Size(81, 25)
-		Me.Command1.Location = New System.Drawing.Point(112, 176)
-		Me.Command1.TabIndex = 0
-		Me.Command1.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.Command1.BackColor = System.Drawing.SystemColors.Control
-		Me.Command1.CausesValidation = True
-		Me.Command1.Enabled = True
-		Me.Command1.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Command1.Cursor = System.Windows.Forms.Cursors.Default
-		Me.Command1.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Command1.TabStop = True
-		Me.Command1.Name = "Command1"
-		Me.Controls.Add(List1)
-		Me.Controls.Add(Command1)
+		Me.EngineInfoList.Size = New System.Drawing.Size(289, 163)
+		Me.EngineInfoList.Location = New System.Drawing.Point(8, 8)
+		Me.EngineInfoList.TabIndex = 1
+		Me.EngineInfoList.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.EngineInfoList.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+		Me.EngineInfoList.BackColor = System.Drawing.SystemColors.Window
+		Me.EngineInfoList.CausesValidation = True
+		Me.EngineInfoList.Enabled = True
+		Me.EngineInfoList.ForeColor = System.Drawing.SystemColors.WindowText
+		Me.EngineInfoList.IntegralHeight = True
+		Me.EngineInfoList.Cursor = System.Windows.Forms.Cursors.Default
+		Me.EngineInfoList.SelectionMode = System.Windows.Forms.SelectionMode.One
+		Me.EngineInfoList.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.EngineInfoList.Sorted = False
+		Me.EngineInfoList.TabStop = True
+		Me.EngineInfoList.Visible = True
+		Me.EngineInfoList.MultiColumn = False
+		Me.EngineInfoList.Name = "EngineInfoList"
+		Me.CloseCommand.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+		Me.CloseCommand.Text = "Close"
+		Me.CloseCommand.Size = New System.Drawing.Size(81, 25)
+		Me.CloseCommand.Location = New System.Drawing.Point(112, 176)
+		Me.CloseCommand.TabIndex = 0
+		Me.CloseCommand.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.CloseCommand.BackColor = System.Drawing.SystemColors.Control
+		Me.CloseCommand.CausesValidation = True
+		Me.CloseCommand.Enabled = True
+		Me.CloseCommand.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.CloseCommand.Cursor = System.Windows.Forms.Cursors.Default
+		Me.CloseCommand.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.CloseCommand.TabStop = True
+		Me.CloseCommand.Name = "CloseCommand"
+		Me.Controls.Add(EngineInfoList)
+		Me.Controls.Add(CloseCommand)
 	End Sub
 #End Region 
 End Class

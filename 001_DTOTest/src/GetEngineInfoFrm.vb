@@ -45,7 +45,7 @@ Friend Class GetEngineInfoFrm
 	End Property
 #End Region 
 	
-	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+	Private Sub CloseCommand_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CloseCommand.Click
 		Me.Hide()
 	End Sub
 End Class

@@ -50,14 +50,14 @@ Friend Class SettingsListForm
 		Dim mySettingListView As System.Windows.Forms.ListView.ListViewItemCollection
 		Dim I As Short
 		Dim Count As Short
-		Dim mybool As Boolean
+		Dim found As Boolean
 
 		' Headers added here go to SettingsListView, and their order must match the sub-items
 		' added in PopulateSettingList.
 		myColumns = Me.SettingsListView.Columns
 		Me.SettingsListView.FullRowSelect = True
 		mySettingListView = Me.SettingsListView.Items
-		mybool = False
+		found = False
 		myColumns.Add("ID", 30)
 		myColumns.Add("Rank", 70)
 		myColumns.Add("Type", 100)
@@ -70,11 +70,11 @@ Friend Class SettingsListForm
 			Category = Session.Categories.Item(I)
 			If Category.CategoryID = catid Then
 				Me.PopulateSettingList(Category)
-				mybool = True
+				found = True
 				Exit For
 			End If
 		Next 
-		InitSession = mybool
+		InitSession = found
 	End Function
 
 	Private Sub PopulateSettingList(ByRef Category As DtoCategory)

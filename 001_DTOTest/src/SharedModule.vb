@@ -24,10 +24,10 @@ Module SharedModule
         Dim ulFlags As Integer
         Dim lParam As Integer
 		Dim iImage As Integer
-		Dim lpfnCallback As SubClassProcDelegate
+		Dim lpfnCallback As BrowseCallbackDelegate
 	End Structure
 	
-    Public Delegate Function SubClassProcDelegate(ByVal hwnd As Integer, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Public Delegate Function BrowseCallbackDelegate(ByVal hwnd As Integer, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
 
 	Private Const CSIDL_NETWORK As Short = &H12s
 	Private Const BIF_BROWSEINCLUDEFILES As Short = &H4000
@@ -131,7 +131,7 @@ Module SharedModule
         BrowseCallbackProc = 0
     End Function
 
-	Private Function GetAddressofFunction(ByRef add As SubClassProcDelegate) As SubClassProcDelegate
+	Private Function GetAddressofFunction(ByRef add As BrowseCallbackDelegate) As BrowseCallbackDelegate
 		GetAddressofFunction = add
 	End Function
 End Module

@@ -55,8 +55,8 @@ Public Class EngineInfoTests
     Public Sub ListsVersionsAndEngineType()
         Dim lines As String() = Nothing
         Click(Main.GetEngineInfoCmd, Answer(Of GetEngineInfoFrm)(Sub(f)
-                                                                     lines = f.List1.Items.Cast(Of String)().Select(Function(l) l.Trim()).ToArray()
-                                                                     f.Command1.PerformClick()
+                                                                     lines = f.EngineInfoList.Items.Cast(Of String)().Select(Function(l) l.Trim()).ToArray()
+                                                                     f.CloseCommand.PerformClick()
                                                                  End Sub))
         Assert.Equal({"", "MajorVersion    :1", "MinorVersion    :0", "dbuApiVersion   :1", "Server Engine", "ClientServerType:1"}, lines)
     End Sub
