@@ -189,7 +189,7 @@ Friend Partial Class DBNamesForm
         form.BoundCheck.CheckState = BoundCheck.CheckState
         form.IntegrityCheck.CheckState = IntegrityCheck.CheckState
         form.Text = "Modify Database"
-        form.NameText.Text = CStr(Compatibility.VB6.Support.GetItemString(DatabaseCombo, DatabaseCombo.SelectedIndex))
+        form.NameText.Text = Compatibility.VB6.Support.GetItemString(DatabaseCombo, DatabaseCombo.SelectedIndex)
         form.DDFLocationText.Text = DDFLocationText.Text
 
         For cnt = 0 To DataLocationsListView.Items.Count - 1

@@ -28,8 +28,6 @@ Friend Class DSNForm
     ''' </summary>
     Public Sub InitSession(ByRef Session As DTOLib2.DtoSession)
         Dim objDSNs As DTOLib2.DtoDSNs
-
-        objDSNs = New DTOLib2.DtoDSNs
         Dim objCurDSN As DTOLib2.DtoDSN
         Dim lstHeaders As Windows.Forms.ListView.ColumnHeaderCollection
         Dim lstItm As System.Windows.Forms.ListViewItem

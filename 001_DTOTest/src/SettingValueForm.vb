@@ -160,7 +160,6 @@ Friend Class SettingValueForm
 		Dim selitems As DTOLib2.DtoSelectionItems
 		
 		selitems = New DTOLib2.DtoSelectionItems
-		item = New DTOLib2.DtoSelectionItem
 		' Any failure in the lookup or the assignment shows the message and skips the refresh,
 		' leaving the old display.
 		On Error GoTo Errlbl
@@ -187,8 +186,6 @@ Friend Class SettingValueForm
 		Dim selitems As DTOLib2.DtoSelectionItems
 		Dim curString As String
 		
-		selitem = New DTOLib2.DtoSelectionItem
-		selitems = New DTOLib2.DtoSelectionItems
 		CheckListView.Items.Clear()
 		
 		For	Each selitem In m_setting.AllPossibleSelections
@@ -221,9 +218,7 @@ Friend Class SettingValueForm
 		Dim selitem As DTOLib2.DtoSelectionItem
 		Dim selitems As DTOLib2.DtoSelectionItems
 		
-		selitem = New DTOLib2.DtoSelectionItem
 		selitems = New DTOLib2.DtoSelectionItems
-		FindNewSelectionItems = New DTOLib2.DtoSelectionItems
 		For i = 1 To CheckListView.Items.Count
 			If CheckListView.Items.Item(i - 1).Checked Then
 				' Row i - 1 is mapped back by ID, which holds only while IDs match the zero-based

@@ -45,9 +45,7 @@ Friend Class SettingsListForm
 	Public Function InitSession(ByRef Session As DtoSession, ByRef catid As Integer) As Boolean
 		Dim Categories As DtoCategories
 		Dim Category As DtoCategory
-		Dim y As System.Windows.Forms.ListViewItem
 		Dim myColumns As System.Windows.Forms.ListView.ColumnHeaderCollection
-		Dim mySettingListView As System.Windows.Forms.ListView.ListViewItemCollection
 		Dim I As Short
 		Dim Count As Short
 		Dim found As Boolean
@@ -56,7 +54,6 @@ Friend Class SettingsListForm
 		' added in PopulateSettingList.
 		myColumns = Me.SettingsListView.Columns
 		Me.SettingsListView.FullRowSelect = True
-		mySettingListView = Me.SettingsListView.Items
 		found = False
 		myColumns.Add("ID", 30)
 		myColumns.Add("Rank", 70)
@@ -86,10 +83,7 @@ Friend Class SettingsListForm
 		' A missing Settings collection is treated as a lack of access rights, so the user is
 		' warned and the form closes with no selection.
 		If Not (mySettings Is Nothing) Then
-			Dim oSetting As Object
-
-			For Each oSetting In mySettings
-				Setting = CType(oSetting, DTOLib2.DtoSetting)
+			For Each Setting In mySettings
 				myItem = Me.SettingsListView.Items.Add(CStr(Setting.SettingID))
 				' Any rank other than Normal is shown as Advanced.
 				If Setting.Rank = DTOLib2.dtoSettingRank.dtoRankNormal Then

@@ -57,20 +57,19 @@ Module SharedModule
 		
 		Dim lpIDList As Integer 'Variable to receive the Pointer to the IDList
 		Dim udtBI As BrowseInfo 'Used to keep the Information
-        Dim MyTitle, szPath As String
+        Dim szPath As String
 		
 		
 		' Kept in a module field because the callback reads it when the dialog opens to preselect
 		' the starting folder.
 		m_CurrentDirectory = StartDir
-		MyTitle = Title
 		' The shell writes into these buffers, so each is first filled with MAX_PATH (260)
 		' characters.
 		szPath = Space(MAX_PATH)
 		
 		With udtBI
 			.hwndOwner = Owner.Handle.ToInt32()
-			.lpszTitle = MyTitle
+			.lpszTitle = Title
 			.pszDisplayName = szPath
 		End With
 		
